@@ -109,6 +109,11 @@ TLC:
     End Sub
 
     Public Sub MnOpInout_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles _MnOpInout_1.Click, _MnOpInout_2.Click
+        If Array.IndexOf(Me.MnOpInout, eventSender) = 1 Then
+            Text2(0).Text = "." & SuffBot
+            Text2(1).Text = "." & SuffPOI
+            Frame5.Visible = True
+        End If
     End Sub
 
     Private Sub MonthCalendar1_DateClick(ByVal DateClicked As Date)
@@ -563,9 +568,11 @@ TDexode:
 
         ' decodage principal suivant le format de saisie demande
 
-        tbl_ligne = ligne.Split(New String() {ControlChars.Cr}, StringSplitOptions.None)
+        tbl_ligne = ligne.Split(New String() {ControlChars.CrLf, ControlChars.Cr, ControlChars.Lf}, StringSplitOptions.None)
         For Each l In tbl_ligne
             decode_poi_Warner(l, tbl, long_tbl)
+            ' Une ligne rejetée (err = 1, comme la dernière ligne vide) n'ajoute rien
+            If long_tbl <> 0 Then Continue For
             item = ListView2.Items.Add(tbl(0))
             item.SubItems.Add(tbl(1))
             item.SubItems.Add(tbl(2))

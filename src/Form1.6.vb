@@ -66,4 +66,76 @@ Partial Friend Class Form1
         flash(ColorTranslator.ToOle(Color.Yellow), "Export : " & nomASC, 2)
     End Sub
 
+    Private Sub mnfic_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles _mnfic_2.Click, _mnfic_3.Click, _mnfic_4.Click, _mnfic_5.Click, _mnfic_6.Click, _mnfic_8.Click, _mnfic_15.Click
+        Dim Index As Integer = Array.IndexOf(Me.mnfic, eventSender)
+        Select Case Index
+            Case 2 ' Charger
+                If Ouvre() Then FichierCharge(CMDialog1Open.FileName)
+            Case 3 ' Sauver
+                ListeSauve(FicActuel)
+            Case 4 ' Sauver sous ...
+                CMDialog1Save.Filter = "fichiers ;|*.csv;*.txt|tous|*.*"
+                If CMDialog1Save.ShowDialog() = DialogResult.OK Then ListeSauve(CMDialog1Save.FileName)
+            Case 5 ' Nouvelle liste
+                ListView2.Items.Clear()
+                For h As Integer = 0 To 8 : Text1(h).Text = "" : Next
+                LigneActive = 0
+                Label7.Text = " "
+                FicActuel = ""
+                Label4.Text = "fichier : "
+                mnfic(3).Enabled = False
+            Case 6 ' Concaténer
+                If Ouvre() Then FichierConcatene(CMDialog1Open.FileName)
+            Case 8 ' Import POI presse papier
+                decode_pressePapier()
+            Case 15 ' Quitter
+                Close()
+        End Select
+    End Sub
+
+    Private Function Ouvre() As Boolean
+        CMDialog1Open.Filter = "fichiers ;|*.csv;*.txt|tous|*.*"
+        If RepDefaut <> "" Then CMDialog1Open.InitialDirectory = RepDefaut
+        Return CMDialog1Open.ShowDialog() = DialogResult.OK
+    End Function
+
+    ' Charger : la ligne d'en-tête du fichier n'est pas une ligne de données
+    Public Sub FichierCharge(ByVal nomfic As String)
+        ListeCharge(nomfic)
+        If ListView2.Items.Count > 0 Then ListView2.Items.RemoveAt(0)
+        mnfic(3).Enabled = True
+    End Sub
+
+    Public Sub FichierConcatene(ByVal nomfic As String)
+        Dim n As Integer = ListView2.Items.Count
+        ListeConcatene(nomfic)
+        If ListView2.Items.Count > n Then ListView2.Items.RemoveAt(n)
+    End Sub
+
+    ' Écrit ce que relit ListeCharge : l'en-tête du mode puis une ligne par ligne de la grille
+    Public Sub ListeSauve(ByVal nomfic As String)
+        FileClose(2)
+        FileOpen(2, nomfic, OpenMode.Output)
+        PrintLine(2, TEntetes)
+        For Each item As ListViewItem In ListView2.Items
+            PrintLine(2, String.Join(";", item.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(c) c.Text)))
+        Next
+        FileClose(2)
+        FicActuel = nomfic
+        Label4.Text = "fichier : " & FicActuel
+        Text = nomfic
+        mnfic(3).Enabled = True
+    End Sub
+
+    Private Sub Command7_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles _Command7_0.Click, _Command7_1.Click
+        Dim Index As Integer = Array.IndexOf(Me.Command7, eventSender)
+        If Index = 0 Then
+            SuffBot = Text2(0).Text.TrimStart("."c)
+            SuffPOI = Text2(1).Text.TrimStart("."c)
+        End If
+        Text2(0).Text = "." & SuffBot
+        Text2(1).Text = "." & SuffPOI
+        Frame5.Visible = False
+    End Sub
+
 End Class
