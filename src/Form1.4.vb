@@ -689,6 +689,7 @@ Derr:
         A.Lat = dtR(A.LatDegDD)
         A.Lon = dtR(A.LonDegDD)
         d = DistGeodes(B, A)
+        Text5.Text = Format(d, "0.0") & " km"
     End Sub
 
     Private Sub MonthCalendar1_DateChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DateRangeEventArgs) Handles MonthCalendar1.DateChanged

@@ -138,4 +138,57 @@ Partial Friend Class Form1
         Frame5.Visible = False
     End Sub
 
+    Private Sub Command1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles _Command1_0.Click, _Command1_1.Click, _Command1_2.Click, _Command1_3.Click
+        Dim Index As Integer = Array.IndexOf(Me.Command1, eventSender)
+        Dim item As ListViewItem
+        If (Index = 1 Or Index = 3) And (LigneActive < 1 Or LigneActive > ListView2.Items.Count) Then
+            flash(ColorTranslator.ToOle(Color.Green), "Aucune ligne active", 1.5) : Exit Sub
+        End If
+        Select Case Index
+            Case 0 ' effacer les champs
+                For h As Integer = 0 To 8 : Text1(h).Text = "" : Next
+            Case 1 ' modifier les données de la ligne
+                item = ListView2.Items(LigneActive - 1)
+                For h As Integer = 0 To 8
+                    If h < item.SubItems.Count Then item.SubItems(h).Text = Text1(h).Text Else item.SubItems.Add(Text1(h).Text)
+                Next
+            Case 2 ' valider comme nouvelle ligne
+                item = ListView2.Items.Add(Text1(0).Text)
+                For h As Integer = 1 To 8 : item.SubItems.Add(Text1(h).Text) : Next
+                LigneActive = item.Index + 1
+                Label7.Text = "ligne " & LigneActive
+            Case 3 ' effacer la ligne active
+                ListView2.Items.RemoveAt(LigneActive - 1)
+                LigneActive = 0
+                Label7.Text = " "
+        End Select
+    End Sub
+
+    Private Sub Command4_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command4.Click
+        If MonthCalendar1.Visible Then
+            MonthCalendar1.Visible = False
+            Command4.Text = "Changer la date"
+        Else
+            MonthCalendar1.Visible = True
+            MonthCalendar1.BringToFront()
+        End If
+    End Sub
+
+    Private Sub Command6_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles _Command6_0.Click
+        Chercher(0)
+    End Sub
+
+    Private Sub Command10_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles _Command10_0.Click, _Command10_1.Click
+        Select Case Array.IndexOf(Me.Command10, eventSender)
+            Case 0 ' Valide Origine
+                If Text1(0).Text.Trim = "" Or Text1(1).Text.Trim = "" Then flash(ColorTranslator.ToOle(Color.Green), "Coordonnées non définies", 1.5) : Exit Sub
+                RefLon = Val(CvDecUS(Text1(0).Text))
+                RefLat = Val(CvDecUS(Text1(1).Text))
+                Label5(0).Text = CvDecUS(RefLon)
+                Label5(1).Text = CvDecUS(RefLat)
+            Case 1 ' dist/ Origine
+                appel_distance()
+        End Select
+    End Sub
+
 End Class
