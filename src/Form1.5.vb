@@ -305,16 +305,16 @@ Partial Friend Class Form1
 
 #Region "Décl base"
     Private Sub _Command3_2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _Command3_2.Click
-
+        DecodeOpenStreetmap()
     End Sub
 
 
     Private Sub _Command3_4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _Command3_4.Click
-
+        DecodeASC()
     End Sub
 
     Private Sub _Command2_2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _Command2_2.Click
-
+        CarteOpenStreetmap()
     End Sub
 
     Private Sub _Label5_0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _Label5_0.Click

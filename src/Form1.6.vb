@@ -191,4 +191,30 @@ Partial Friend Class Form1
         End Select
     End Sub
 
+    Private Sub Command3_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles _Command3_0.Click, _Command3_1.Click
+        Select Case Array.IndexOf(Me.Command3, eventSender)
+            Case 0
+                DecodeGoogleMap()
+            Case 1
+                DecodeGeoportail()
+        End Select
+    End Sub
+
+    Private Sub Command2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles _Command2_0.Click, _Command2_1.Click
+        Select Case Array.IndexOf(Me.Command2, eventSender)
+            Case 0
+                CarteGoogleMap()
+            Case 1
+                CarteGeoportail()
+        End Select
+    End Sub
+
+    Private Sub ConvertMenu_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles _ConvertMenu_1.Click
+        If WebOK Then
+            AppelWeb("http://geofree.fr/gf/coordinateConv.asp")
+        Else
+            testWebOK()
+        End If
+    End Sub
+
 End Class
