@@ -1,0 +1,33 @@
+<TestFixture>
+Public Class CarteTests
+    <TearDown>
+    Public Sub Fin()
+        Ferme()
+    End Sub
+
+    Private Function Page(ByVal f As Form1) As String
+        Assert.Throws(Of ComponentModel.Win32Exception)(Sub() Clic(f, "Button5"))
+        Return File.ReadAllText(Dossier("$$#tmp.html")).Replace(vbCr, "").Replace(vbLf, "")
+    End Function
+
+    <Test>
+    Public Sub LaCarteDUneRechercheMontreLesDeuxPoints()
+        Dim f As Form1 = Demarre(CsvDeux & "1.7703;45.2671;Tulle;01/01/2025;;;;;19" & vbLf)
+        f.Text4.Text = "/12/2026"
+        Repond(Sub() Clic(f, "_Command6_0"))
+        f.CheckBox3.Checked = True
+        Dim html As String = Page(f)
+        StringAssert.Contains("var points = [['Limoges',45.8336,1.2611,1],['Paris',48.8566,2.3522,2]];", html)
+        StringAssert.Contains("zoom: 6,", html)
+        StringAssert.Contains("LatLng( 47.3451, 1.80665)", html)
+        f.CheckBox3.Checked = False
+        StringAssert.Contains("[[' N° 1',45.8336,1.2611,1],[' N° 2',48.8566,2.3522,2]]", Page(f))
+    End Sub
+
+    <Test>
+    Public Sub LAideDesCoordonneesEstLaOuLeMenuLaCherche()
+        Dim f As Form1 = Demarre()
+        Assert.Throws(Of ComponentModel.Win32Exception)(Sub() Clic(f, "ImportCoordonnéesToolStripMenuItem"))
+        StringAssert.StartsWith("%PDF", File.ReadAllText("PoiBaseCoord.pdf"))
+    End Sub
+End Class
