@@ -24,5 +24,6 @@ export GEOCODER_PORT=${GEOCODER_PORT:-8642}
 mono stubs/bin/geocoder/Geocoder.exe &
 geocoder=$!
 trap 'kill $geocoder 2>/dev/null' EXIT
+for i in $(seq 50); do (echo > /dev/tcp/127.0.0.1/$GEOCODER_PORT) 2>/dev/null && break; sleep 0.2; done
 cd $out
 MONO_IOMAP=all LD_LIBRARY_PATH="$root/stubs/bin${LD_LIBRARY_PATH:+:$LD_LIBRARY_PATH}" http_proxy=http://127.0.0.1:$GEOCODER_PORT $run

@@ -34,20 +34,30 @@ Public Class CoordonneesTests
         Assert.AreEqual("1.53 45.16 Autre lieu", Importe(f, "_Command3_4", "1.53, 45.16, Autre lieu"))
     End Sub
 
-    <Test>
-    Public Sub LesCartesLeConvertisseurEtLItineraireOuvrentLeurPage()
-        Dim f As Form1 = Demarre()
+    ' The pages that the shell stand-in is asked to open while action runs
+    Private Function Ouvertures(ByVal action As Action) As String()
         Dim appels As String = Dossier("shell.log")
         File.Delete(appels)
         Environment.SetEnvironmentVariable("SHELLEXECUTE_LOG", appels)
+        Try
+            action()
+        Finally
+            Environment.SetEnvironmentVariable("SHELLEXECUTE_LOG", Nothing)
+        End Try
+        Return If(File.Exists(appels), File.ReadAllLines(appels), New String() {})
+    End Function
+
+    <Test>
+    Public Sub LesCartesLeConvertisseurEtLItineraireOuvrentLeurPage()
+        Dim f As Form1 = Demarre()
         f.Text1(0).Text = "1.2611" : f.Text1(1).Text = "45.8336"
         Clic(f, "_Command10_0")
         f.Text1(0).Text = "2.3522" : f.Text1(1).Text = "48.8566"
-        For Each bouton As String In {"_Command2_0", "_Command2_1", "_Command2_2", "_ConvertMenu_1", "Button3"}
-            Clic(f, bouton)
-        Next
-        Environment.SetEnvironmentVariable("SHELLEXECUTE_LOG", Nothing)
-        Dim lignes() As String = File.ReadAllLines(appels)
+        Dim lignes() As String = Ouvertures(Sub()
+                                                For Each bouton As String In {"_Command2_0", "_Command2_1", "_Command2_2", "_ConvertMenu_1", "Button3"}
+                                                    Clic(f, bouton)
+                                                Next
+                                            End Sub)
         Assert.AreEqual(5, lignes.Length)
         Assert.AreEqual("ShellExecute open http://maps.google.com/maps?q=48.8566%2C2.3522", lignes(0))
         StringAssert.StartsWith("ShellExecute open https://www.geoportail.gouv.fr/carte?c=2.3522,48.8566&z=", lignes(1))
@@ -59,15 +69,10 @@ Public Class CoordonneesTests
     <Test>
     Public Sub SansCoordonneesLItineraireNOuvreRien()
         Dim f As Form1 = Demarre()
-        Dim appels As String = Dossier("shell.log")
-        File.Delete(appels)
-        Environment.SetEnvironmentVariable("SHELLEXECUTE_LOG", appels)
         f.Text1(0).Text = "1.2611" : f.Text1(1).Text = "45.8336"
         Clic(f, "_Command10_0")
         f.Text1(0).Text = ""
-        Clic(f, "Button3")
-        Environment.SetEnvironmentVariable("SHELLEXECUTE_LOG", Nothing)
+        Assert.IsEmpty(Ouvertures(Sub() Clic(f, "Button3")))
         Assert.AreEqual("Redéfinir les coordonnées", f.LblflashX.Text)
-        Assert.IsFalse(File.Exists(appels))
     End Sub
 End Class
