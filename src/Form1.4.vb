@@ -336,6 +336,7 @@ TCarteOpenStreetmap:
     End Sub
 
     Public Sub StartProcess(ByVal sFile As String, Optional ByVal sParameters As String = "")
+        ShellExecute(0, "open", sFile, sParameters, "", SW_SHOWNORMAL)
     End Sub
 
     Public Sub flash(ByRef couleur As Double, ByRef chn As String, ByRef delai As Double)

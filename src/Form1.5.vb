@@ -338,7 +338,7 @@ Partial Friend Class Form1
     Private Sub ImportCoordonnéesToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ImportCoordonnéesToolStripMenuItem.Click
         ' The relative path is resolved against the working directory and opened by its file
         ' association.
-        Process.Start("PoiBaseCoord.pdf")
+        StartProcess("PoiBaseCoord.pdf")
     End Sub
 
     Private Sub _Mnu_9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _Mnu_9.Click

@@ -14,7 +14,7 @@ Partial Friend Class Form1
     End Sub
 
     Private Sub AppelWeb(ByVal url As String)
-        ShellExecute(0, "open", url, "", "", SW_SHOWNORMAL)
+        StartProcess(url)
     End Sub
 
     Private Sub RAZ_Couleur()

@@ -77,7 +77,7 @@ Module Jscript
             FileClose(1)
             Application.DoEvents()
 
-            Process.Start(Ch_tmp)
+            Form1.StartProcess(Ch_tmp)
 
             FileClose(1)
 

@@ -6,7 +6,10 @@ Public Class CarteTests
     End Sub
 
     Private Function Page(ByVal f As Form1) As String
-        Assert.Throws(Of ComponentModel.Win32Exception)(Sub() Clic(f, "Button5"))
+        Dim lignes() As String = Ouvertures(Sub() Clic(f, "Button5"))
+        Assert.AreEqual(1, lignes.Length)
+        StringAssert.StartsWith("ShellExecute open ", lignes(0))
+        StringAssert.EndsWith("$$#tmp.html", lignes(0))
         Return File.ReadAllText(Dossier("$$#tmp.html")).Replace(vbCr, "").Replace(vbLf, "")
     End Function
 
@@ -27,7 +30,7 @@ Public Class CarteTests
     <Test>
     Public Sub LAideDesCoordonneesEstLaOuLeMenuLaCherche()
         Dim f As Form1 = Demarre()
-        Assert.Throws(Of ComponentModel.Win32Exception)(Sub() Clic(f, "ImportCoordonnéesToolStripMenuItem"))
+        Assert.AreEqual({"ShellExecute open PoiBaseCoord.pdf"}, Ouvertures(Sub() Clic(f, "ImportCoordonnéesToolStripMenuItem")))
         StringAssert.StartsWith("%PDF", File.ReadAllText("PoiBaseCoord.pdf"))
     End Sub
 End Class

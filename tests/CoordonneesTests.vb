@@ -34,19 +34,6 @@ Public Class CoordonneesTests
         Assert.AreEqual("1.53 45.16 Autre lieu", Importe(f, "_Command3_4", "1.53, 45.16, Autre lieu"))
     End Sub
 
-    ' The pages that the shell stand-in is asked to open while action runs
-    Private Function Ouvertures(ByVal action As Action) As String()
-        Dim appels As String = Dossier("shell.log")
-        File.Delete(appels)
-        Environment.SetEnvironmentVariable("SHELLEXECUTE_LOG", appels)
-        Try
-            action()
-        Finally
-            Environment.SetEnvironmentVariable("SHELLEXECUTE_LOG", Nothing)
-        End Try
-        Return If(File.Exists(appels), File.ReadAllLines(appels), New String() {})
-    End Function
-
     <Test>
     Public Sub LesCartesLeConvertisseurEtLItineraireOuvrentLeurPage()
         Dim f As Form1 = Demarre()

@@ -83,4 +83,17 @@ Module Poste
         Next
         Return String.Join(";", s)
     End Function
+
+    ' The pages that the shell stand-in is asked to open while action runs
+    Public Function Ouvertures(ByVal action As Action) As String()
+        Dim appels As String = Dossier("shell.log")
+        File.Delete(appels)
+        Environment.SetEnvironmentVariable("SHELLEXECUTE_LOG", appels)
+        Try
+            action()
+        Finally
+            Environment.SetEnvironmentVariable("SHELLEXECUTE_LOG", Nothing)
+        End Try
+        Return If(File.Exists(appels), File.ReadAllLines(appels), New String() {})
+    End Function
 End Module
