@@ -66,7 +66,7 @@ Partial Friend Class Form1
         flash(ColorTranslator.ToOle(Color.Yellow), "Export : " & nomASC, 2)
     End Sub
 
-    Private Sub mnfic_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles _mnfic_2.Click, _mnfic_3.Click, _mnfic_4.Click, _mnfic_5.Click, _mnfic_6.Click, _mnfic_8.Click, _mnfic_15.Click
+    Private Sub mnfic_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles _mnfic_2.Click, _mnfic_3.Click, _mnfic_4.Click, _mnfic_5.Click, _mnfic_6.Click, _mnfic_8.Click, _mnfic_9.Click, _mnfic_12.Click, _mnfic_15.Click
         Dim Index As Integer = Array.IndexOf(Me.mnfic, eventSender)
         Select Case Index
             Case 2 ' Charger
