@@ -6,7 +6,7 @@ cd "$(dirname "$0")"
 root=$PWD
 case "$1" in
   test) project=tests/PoiBaseJscript.Tests.vbproj; out=tests/bin/Release/net48; run="xvfb-run -a mono PoiBaseJscript.Tests.exe" ;;
-  start) project=src/PoiBaseJscript.vbproj; out=src/bin/Release/net48; run="mono PoiBaseJscript.exe" ;;
+  start) project=src/PoiBaseJscript.vbproj; out=src/bin/Release/net48; run="env LANG=fr_FR.UTF-8 mono PoiBaseJscript.exe" ;;
   *) echo "usage: bash run.sh test|start"; exit 2 ;;
 esac
 need=""
