@@ -163,7 +163,7 @@ Partial Class Form1
 
         Dim toto As String
         Dim PathFic As String
-        PathFic = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().GetName().CodeBase)
+        PathFic = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().Location)
         toto = PathFic & "\" & "$$#tmp.html"
 
         ' A temporary page left over from an earlier run is deleted at start-up.
@@ -179,9 +179,9 @@ Partial Class Form1
 
         End If
         listview2_Click(ListView2, New System.EventArgs())
-        ' RemoveAt(0) throws on an empty list, so the else branch above always leaves at least one
-        ' row for the click handler and this removal.
-        ListView2.Items.RemoveAt(0)
+        ' The else branch above leaves one row for the click handler and this removal; an empty
+        ' file leaves none.
+        If ListView2.Items.Count > 0 Then ListView2.Items.RemoveAt(0)
 
     End Sub
 
@@ -206,16 +206,14 @@ Partial Class Form1
         FileClose(1)
         FileOpen(1, FicIni, OpenMode.Input)
         Do While Not EOF(1)
-            ' Input reads one comma- or line-delimited field at a time, so a comma inside a line
-            ' splits it into separate reads.
-            Input(1, ligI)
+            ligI = LineInput(1)
             ' Pi is the 1-based position of the first "=", and 0 when the line has none. For
             ' "FICDEFAUT=a.csv", IndexOf gives 9 and Pi is 10, so the key is the first 9
             ' characters and the value is the last 15 - 10 = 5 characters, "a.csv".
             Pi = ligI.IndexOf("="c) + 1
             ' Keys are trimmed and upper-cased, so they match in any case. Values are only trimmed
             ' and keep their case.
-            If Pi <> 0 Then CleI = Mid(ligI, 1, Pi - 1).Trim.ToUpper
+            If Pi <> 0 Then CleI = Mid(ligI, 1, Pi - 1).Trim.ToUpper Else CleI = ""
             ValI = Microsoft.VisualBasic.Right(ligI, ligI.Length - Pi).Trim
             Select Case CleI
                 Case "FICDEFAUT"

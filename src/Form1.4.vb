@@ -30,7 +30,7 @@ Partial Friend Class Form1
             ' already in use.
             FileClose(2)
             FileOpen(2, nomfic, OpenMode.Input)
-            Do
+            Do While Not EOF(2)
                 long_tbl = 0
                 ligne = LineInput(2)
                 ' Plain split with no quoting, so a ";" inside a field shifts the following
@@ -48,12 +48,13 @@ Partial Friend Class Form1
                 ' Counts every line read, skipped ones too. After the loop any non-zero count
                 ' collapses to 1.
                 LigneActive = LigneActive + 1
-            Loop Until EOF(2)
+            Loop
             Command1(1).Enabled = True
             If LigneActive > 0 Then LigneActive = 1
             FileClose(2)
         End If
 TLC:
+        FileClose(2)
     End Sub
 
     ''' <summary>
@@ -73,7 +74,7 @@ TLC:
             ListView2.Items.Clear()
             LigneActive = 0
             Label7.Text = " "
-            Do
+            Do While Not EOF(2)
                 long_tbl = 0
                 ligne = LineInput(2)
                 tbl = ligne.Split(";")
@@ -86,7 +87,7 @@ TLC:
                     End With
                 End If
                 LigneActive = LigneActive + 1
-            Loop Until EOF(2)
+            Loop
             Command1(1).Enabled = True
             If LigneActive > 0 Then LigneActive = 1
             FileClose(2)
@@ -237,14 +238,14 @@ TLC:
         If Text1(0).Text <> "" Then
             lng = CvDecUS(Text1(0).Text)
             If CoordEnGradesToolStripMenuItem.Checked Then
-                lng = Conv_Lng(lng)
+                lng = CvDecUS(Conv_Lng(Val(lng)))
             End If
             url_geoportail = url_geoportail & lng
         End If
         If Text1(1).Text <> "" Then
             lat = CvDecUS(Text1(1).Text)
             If CoordEnGradesToolStripMenuItem.Checked Then
-                lat = Conv_Lat(lat)
+                lat = CvDecUS(Conv_Lat(Val(lat)))
             End If
             url_geoportail = url_geoportail & "," & lat & "&z=" & Zoom & "&l0=ORTHOIMAGERY.ORTHOPHOTOS::GEOPORTAIL:OGC:WMTS(0)&l1=GEOGRAPHICALGRIDSYSTEMS.PLANIGN::GEOPORTAIL:OGC:WMTS(0)&l2=GEOGRAPHICALGRIDSYSTEMS.MAPS::GEOPORTAIL:OGC:WMTS(1)&permalink=yes"
         End If
@@ -271,7 +272,7 @@ TCarteGeoportail:
             If Text1(1).Text <> "" Then
                 lat = CvDecUS(Text1(1).Text)
                 If CoordEnGradesToolStripMenuItem.Checked Then
-                    lat = Conv_Lat(lat)
+                    lat = CvDecUS(Conv_Lat(Val(lat)))
                 End If
                 ' Google takes latitude first, then "%2C" (an encoded comma), then longitude.
                 url_googlemap = url_googlemap & lat & "%2C"
@@ -279,7 +280,7 @@ TCarteGeoportail:
             If Text1(0).Text <> "" Then
                 lng = CvDecUS(Text1(0).Text)
                 If CoordEnGradesToolStripMenuItem.Checked Then
-                    lng = Conv_Lng(lng)
+                    lng = CvDecUS(Conv_Lng(Val(lng)))
                 End If
                 url_googlemap = url_googlemap & lng
             End If
@@ -306,11 +307,13 @@ TCarteGoogleMap:
         Else
             If Text1(0).Text <> "" Then
                 lng = CvDecUS(Text1(0).Text)
+                If CoordEnGradesToolStripMenuItem.Checked Then lng = CvDecUS(Conv_Lng(Val(lng)))
             End If
             If Text1(1).Text <> "" Then
                 lat = (CvDecUS(Text1(1).Text))
+                If CoordEnGradesToolStripMenuItem.Checked Then lat = CvDecUS(Conv_Lat(Val(lat)))
             End If
-            ' The OSM path is zoom/lat/lng. The grade conversion is not applied here.
+            ' The OSM path is zoom/lat/lng.
             url_openstreetmap = url_openstreetmap & lat & "/" & lng
         End If
 
@@ -340,8 +343,8 @@ TCarteOpenStreetmap:
     End Sub
 
     Public Sub flash(ByRef couleur As Double, ByRef chn As String, ByRef delai As Double)
-        Dim deb_temps As Integer
-        Dim fin_temps As Double
+        Dim deb_temps As Date
+        Dim fin_temps As Date
 
         FraFlash.BackColor = ColorTranslator.FromOle(couleur)
         LblflashX.BackColor = Color.White
@@ -356,11 +359,9 @@ TCarteOpenStreetmap:
         LblflashX.Width = FraFlash.Width - 20
         LblflashX.Text = chn
 
-        ' Assigning to an Integer rounds the start time to whole seconds, so the wait can be up to
-        ' half a second off the requested delai.
-        deb_temps = DateTime.Now.TimeOfDay.TotalSeconds
-        fin_temps = deb_temps + delai
-        While (DateTime.Now.TimeOfDay.TotalSeconds < fin_temps)
+        deb_temps = DateTime.Now
+        fin_temps = deb_temps.AddSeconds(delai)
+        While (DateTime.Now < fin_temps)
             FraFlash.Visible = True
             ' Other events, clicks included, are processed during the wait and can re-enter the
             ' form's code.

@@ -94,7 +94,7 @@ Module Jscript
         Dim Tab_poi() As String
         Dim nbr_poi As Integer
         Dim n As Integer
-        Dim Max_Long As Double = 90
+        Dim Max_Long As Double = 180
         Dim Max_Lat As Double = 180
         Dim Min_Long As Double = -180
         Dim Min_Lat As Double = -90
@@ -125,9 +125,9 @@ Module Jscript
                 If Val(Tab_poi(1)) < Max_Lat Then Max_Lat = Val(Tab_poi(1))
 
                 'Assigne ch2 par la formatisation necessaire du POI
-                If n = 9 Then Remplace_Car(Tab_Base(n), ",", "-")
+                Tab_poi(2) = Remplace_Car(Tab_poi(2), ",", "-")
                 ch2 = ch2 + "['"
-                ch2 = ch2 + Tab_poi(2) + "'," + CRLF
+                ch2 = ch2 + Tab_poi(2).Replace("\", "\\").Replace("'", "\'").Replace("<", "\x3C") + "'," + CRLF
                 ch2 = ch2 + Tab_poi(1) + "," + Tab_poi(0) + CRLF + "," + Tab_poi(9) + "]"
                 If n < nbr_poi - 1 Then ch2 = ch2 + "," + CRLF
             Next

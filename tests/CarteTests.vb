@@ -28,6 +28,15 @@ Public Class CarteTests
     End Sub
 
     <Test>
+    Public Sub UnNomAvecApostropheResteUneChaineDuScript()
+        Dim f As Form1 = Demarre(CsvDeux.Replace("Paris", "Chez l'Ours"))
+        f.Text4.Text = "/12/2026"
+        Repond(Sub() Clic(f, "_Command6_0"))
+        f.CheckBox3.Checked = True
+        StringAssert.Contains("['Chez l\'Ours',48.8566,2.3522,2]", Page(f))
+    End Sub
+
+    <Test>
     Public Sub LAideDesCoordonneesEstLaOuLeMenuLaCherche()
         Dim f As Form1 = Demarre()
         Assert.AreEqual({"ShellExecute open PoiBaseCoord.pdf"}, Ouvertures(Sub() Clic(f, "ImportCoordonnéesToolStripMenuItem")))

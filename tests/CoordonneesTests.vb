@@ -54,6 +54,28 @@ Public Class CoordonneesTests
     End Sub
 
     <Test>
+    Public Sub EnGradesLesTroisCartesOuvrentLePointEnDegresMemeEnFrancais()
+        Dim f As Form1 = Demarre()
+        f.CoordEnGradesToolStripMenuItem.Checked = True
+        f.Text1(0).Text = "0,5" : f.Text1(1).Text = "50,5"
+        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("fr-FR")
+        Dim lignes() As String
+        Try
+            lignes = Ouvertures(Sub()
+                                    For Each bouton As String In {"_Command2_0", "_Command2_1", "_Command2_2"}
+                                        Clic(f, bouton)
+                                    Next
+                                End Sub)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+        Assert.AreEqual("ShellExecute open http://maps.google.com/maps?q=45.45%2C2.78722917", lignes(0))
+        StringAssert.StartsWith("ShellExecute open https://www.geoportail.gouv.fr/carte?c=2.78722917,45.45&z=", lignes(1))
+        Assert.AreEqual("ShellExecute open http://www.openstreetmap.org/#map=16/45.45/2.78722917", lignes(2))
+    End Sub
+
+    <Test>
     Public Sub SansCoordonneesLItineraireNOuvreRien()
         Dim f As Form1 = Demarre()
         f.Text1(0).Text = "1.2611" : f.Text1(1).Text = "45.8336"

@@ -44,6 +44,18 @@ Public Class FichiersTests
     End Sub
 
     <Test>
+    Public Sub UnFichierVideSeChargeSeConcateneEtDemarreSansLigne()
+        File.WriteAllText("vide.csv", "")
+        Dim f As Form1 = Demarre(CsvDeux)
+        f.FichierConcatene("vide.csv")
+        Assert.AreEqual(2, f.ListView2.Items.Count)
+        f.FichierCharge("vide.csv")
+        Assert.AreEqual(0, f.ListView2.Items.Count)
+        Assert.AreEqual("fichier : vide.csv", f.Label4.Text)
+        Assert.AreEqual(0, Demarre("").ListView2.Items.Count)
+    End Sub
+
+    <Test>
     Public Sub ImportPressePapierAjouteUneLigneParLignePoiWarner()
         Dim f As Form1 = Demarre()
         Clipboard.SetText("1.2611,45.8336,""Limoges(15.12.26 08h30 2h)""" & vbCrLf & "2.3522,48.8566,""Paris(14.12.87 09h00 1h)""" & vbCrLf)
