@@ -11,6 +11,15 @@ Public Class CoordonneesTests
         Return f.Text1(0).Text & " " & f.Text1(1).Text & " " & f.Text1(2).Text
     End Function
 
+    ' The pages opened by clicking these buttons in turn
+    Private Function Ouvre(ByVal f As Form1, ByVal ParamArray boutons() As String) As String()
+        Return Ouvertures(Sub()
+                              For Each bouton As String In boutons
+                                  Clic(f, bouton)
+                              Next
+                          End Sub)
+    End Function
+
     <Test>
     Public Sub ImportGoogleMapEtLieuditDuGeocodeur()
         Assert.AreEqual("1.26 45.83 Limoges", Importe(Demarre(), "_Command3_0", "https://www.google.fr/maps/@45.83,1.26,15z"))
@@ -40,11 +49,7 @@ Public Class CoordonneesTests
         f.Text1(0).Text = "1.2611" : f.Text1(1).Text = "45.8336"
         Clic(f, "_Command10_0")
         f.Text1(0).Text = "2.3522" : f.Text1(1).Text = "48.8566"
-        Dim lignes() As String = Ouvertures(Sub()
-                                                For Each bouton As String In {"_Command2_0", "_Command2_1", "_Command2_2", "_ConvertMenu_1", "Button3"}
-                                                    Clic(f, bouton)
-                                                Next
-                                            End Sub)
+        Dim lignes() As String = Ouvre(f, "_Command2_0", "_Command2_1", "_Command2_2", "_ConvertMenu_1", "Button3")
         Assert.AreEqual(5, lignes.Length)
         Assert.AreEqual("ShellExecute open http://maps.google.com/maps?q=48.8566%2C2.3522", lignes(0))
         StringAssert.StartsWith("ShellExecute open https://www.geoportail.gouv.fr/carte?c=2.3522,48.8566&z=", lignes(1))
@@ -62,11 +67,7 @@ Public Class CoordonneesTests
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("fr-FR")
         Dim lignes() As String
         Try
-            lignes = Ouvertures(Sub()
-                                    For Each bouton As String In {"_Command2_0", "_Command2_1", "_Command2_2"}
-                                        Clic(f, bouton)
-                                    Next
-                                End Sub)
+            lignes = Ouvre(f, "_Command2_0", "_Command2_1", "_Command2_2")
         Finally
             Threading.Thread.CurrentThread.CurrentCulture = culture
         End Try
