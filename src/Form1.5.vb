@@ -263,13 +263,13 @@ Partial Friend Class Form1
             chn1 = ""
             chn2 = ""
             chn2 = Jscript.Liste_Poi(ChnCarte)
-            If DElta_Pos > 0.000001 Then
-                ' Natural log: DElta_Pos 0.01 gives Int(ln 500000) = 13, and 50 gives Int(ln 100)
+            If Delta_Pos > 0.000001 Then
+                ' Natural log: Delta_Pos 0.01 gives Int(ln 500000) = 13, and 50 gives Int(ln 100)
                 ' = 4. Str adds a leading space.
-                Chn_Ajust = Str(Int(Math.Log(5000 / DElta_Pos)))
+                Chn_Ajust = Str(Int(Math.Log(5000 / Delta_Pos)))
             Else : Chn_Ajust = "14"
             End If
-            ' The string is compared numerically; DElta_Pos above about 1839 makes the log fall
+            ' The string is compared numerically; Delta_Pos above about 1839 makes the log fall
             ' below 1, and the zoom level is then forced to 2.
             If Chn_Ajust < 1 Then Chn_Ajust = "2"  ' centrage automatique du niveau de zoom
 

@@ -1,7 +1,7 @@
 Module Jscript
 
     'Creation_html_file
-    Sub Creation_Html(ch1 As String, ch2 As String, ch3 As String)
+    Sub Creation_Html(Points As String, Zoom As String, Centre As String)
         Dim Tab() As String
         Dim Fich_Base As String
         Dim Ch_tmp As String
@@ -33,44 +33,40 @@ Module Jscript
             Loop Until EOF(1)
             FileClose(1)
 
-            Dim nbr_poi As Integer
             Tab = Split(ch0, Separ, -1)
-            nbr_poi = UBound(Tab)
 
             Dim tab_poi() As String
-            Dim Tab_Ch1() As String
+            Dim Tab_Points() As String
             Dim nbr As Integer, n As Integer
-            ' Each point in ch1 starts with "['" and needs at least three comma fields; element 0
+            ' Each point in Points starts with "['" and needs at least three comma fields; element 0
             ' holds the text before the first point and is skipped.
-            Tab_Ch1 = Split(ch1, "['", -1)
-            nbr = UBound(Tab_Ch1)
+            Tab_Points = Split(Points, "['", -1)
+            nbr = UBound(Tab_Points)
             ch0 = Tab(0)
             For n = 1 To nbr
-                tab_poi = Split(Tab_Ch1(n), ",")
+                tab_poi = Split(Tab_Points(n), ",")
 
                 If Form1.CheckBox3.Checked Then
-                    If Form1.CheckBox3.Checked Then
-                        tab_poi(0) = Replace(tab_poi(0), "[", "(")
-                        tab_poi(0) = Replace(tab_poi(0), "]", ")")
-                        tab_poi(0) = Replace(tab_poi(0), " l'église", " l église ")
-                    End If
+                    tab_poi(0) = Replace(tab_poi(0), "[", "(")
+                    tab_poi(0) = Replace(tab_poi(0), "]", ")")
+                    tab_poi(0) = Replace(tab_poi(0), " l'église", " l église ")
                 End If
                 ' A point with a zero coordinate is left out.
                 If Val(tab_poi(1)) * Val(tab_poi(2)) = 0 Then
                     Beep()
                 Else
                     If Form1.CheckBox3.Checked Then
-                        ch0 = ch0 + "['" + tab_poi(0) + "," + tab_poi(1) + "," + tab_poi(2) + "," + CStr(Val(n)) + "]"
+                        ch0 = ch0 + "['" + tab_poi(0) + "," + tab_poi(1) + "," + tab_poi(2) + "," + CStr(n) + "]"
                     Else
                         ' Without names, points are labelled by their position, such as "N° 3".
-                        ch0 = ch0 + "[' N° " + CStr(n) + "'," + tab_poi(1) + "," + tab_poi(2) + "," + CStr(Val(n)) + "]"
+                        ch0 = ch0 + "[' N° " + CStr(n) + "'," + tab_poi(1) + "," + tab_poi(2) + "," + CStr(n) + "]"
                     End If
                     If n < nbr Then ch0 = ch0 + ","
                 End If
                 If n > 32 Then Beep()
             Next
 
-            ch0 = ch0 + Tab(1) + ch2 + Tab(2) + ch3 + Tab(3)
+            ch0 = ch0 + Tab(1) + Zoom + Tab(2) + Centre + Tab(3)
 
             FileOpen(1, Ch_tmp, OpenMode.Output)
             PrintLine(1, ch0)
@@ -86,30 +82,29 @@ Module Jscript
 
     End Sub
 
-    Function Liste_Poi(file As String) As String
-        ' recupere les valeurs Lat et Long dans la variable file
+    Function Liste_Poi(Chn_Poi As String) As String
+        ' recupere les valeurs Lat et Long dans la variable Chn_Poi
         ' rempli une variable de String avec ces valeurs pour
         ' affichage dans un fichier html google maps
         Dim Tab_Base() As String
         Dim Tab_poi() As String
         Dim nbr_poi As Integer
         Dim n As Integer
-        Dim Max_Long As Double = 180
-        Dim Max_Lat As Double = 180
-        Dim Min_Long As Double = -180
-        Dim Min_Lat As Double = -90
+        Dim Min_Long As Double = 180
+        Dim Min_Lat As Double = 180
+        Dim Max_Long As Double = -180
+        Dim Max_Lat As Double = -90
         Dim ch2 As String = ""
 
-        If Not (file = "") Then
-            'Sectionne  le fichier file en n® de POI 
+        If Not (Chn_Poi = "") Then
+            'Sectionne  la chaine Chn_Poi en n® de POI 
             Baryc_Long = 0
             Baryc_Lat = 0
-            DElta_Pos = 0
+            Delta_Pos = 0
             Dim ch As String = "$#$"
-            ' Records end with "$#$", so the last split piece is ignored; file needs at least one
+            ' Records end with "$#$", so the last split piece is ignored; Chn_Poi needs at least one
             ' separator or the averages divide by zero.
-            Tab_Base = Split(file, ch, -1)
-            Tab_Base = Split(file, ch, -1)
+            Tab_Base = Split(Chn_Poi, ch, -1)
             nbr_poi = UBound(Tab_Base)
 
             For n = 0 To nbr_poi - 1
@@ -119,10 +114,10 @@ Module Jscript
                 Baryc_Long = Baryc_Long + Val(Tab_poi(0))
                 Baryc_Lat = Baryc_Lat + Val(Tab_poi(1))
                 'Calcul des extrèmes
-                If Val(Tab_poi(0)) > Min_Long Then Min_Long = Val(Tab_poi(0))
-                If Val(Tab_poi(1)) > Min_Lat Then Min_Lat = Val(Tab_poi(1))
-                If Val(Tab_poi(0)) < Max_Long Then Max_Long = Val(Tab_poi(0))
-                If Val(Tab_poi(1)) < Max_Lat Then Max_Lat = Val(Tab_poi(1))
+                If Val(Tab_poi(0)) > Max_Long Then Max_Long = Val(Tab_poi(0))
+                If Val(Tab_poi(1)) > Max_Lat Then Max_Lat = Val(Tab_poi(1))
+                If Val(Tab_poi(0)) < Min_Long Then Min_Long = Val(Tab_poi(0))
+                If Val(Tab_poi(1)) < Min_Lat Then Min_Lat = Val(Tab_poi(1))
 
                 'Assigne ch2 par la formatisation necessaire du POI
                 Tab_poi(2) = Remplace_Car(Tab_poi(2), ",", "-")
@@ -135,7 +130,7 @@ Module Jscript
             Baryc_Long = Baryc_Long / nbr_poi
             Baryc_Lat = Baryc_Lat / nbr_poi
             'Calcul de l'emprise totale des POIs
-            DElta_Pos = (Min_Long - Max_Long) * (Min_Long - Max_Long) + (Min_Lat - Max_Lat) * (Min_Lat - Max_Lat)
+            Delta_Pos = (Max_Long - Min_Long) * (Max_Long - Min_Long) + (Max_Lat - Min_Lat) * (Max_Lat - Min_Lat)
 
             Return ch2
         End If

@@ -10,7 +10,7 @@ Module Module1
     Public FMode As Integer
     Public Text_Act As Integer
     Public ChnCarte As String = ""
-    Public Baryc_Long, Baryc_Lat, DElta_Pos As Double
+    Public Baryc_Long, Baryc_Lat, Delta_Pos As Double
     Public RefLat, RefLon As Double
 
     ' Un point : LatDegDD, LonDegDD en degrés décimaux ; Lat, Lon en radians
