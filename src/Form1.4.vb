@@ -5,12 +5,6 @@ Imports System.Drawing
 Partial Friend Class Form1
 	Inherits System.Windows.Forms.Form
 	
-	'UPGRADE_WARNING: Les valeurs de tableau peuvent être initialisées par New. Cliquez ici pour en savoir plus. 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="370B1CA0-893A-48ED-89C1-AB167A812504"'
-    'UPGRADE_WARNING: Les valeurs de tableau peuvent être initialisées par New. Cliquez ici pour en savoir plus. 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="370B1CA0-893A-48ED-89C1-AB167A812504"'
-    'UPGRADE_WARNING: Les valeurs de tableau peuvent être initialisées par New. Cliquez ici pour en savoir plus. 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="370B1CA0-893A-48ED-89C1-AB167A812504"'
-    'UPGRADE_WARNING: Les valeurs de tableau peuvent être initialisées par New. Cliquez ici pour en savoir plus. 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="370B1CA0-893A-48ED-89C1-AB167A812504"'
-	'UPGRADE_WARNING: Les valeurs de tableau peuvent être initialisées par New. Cliquez ici pour en savoir plus. 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="370B1CA0-893A-48ED-89C1-AB167A812504"'
-    'UPGRADE_WARNING: Les valeurs de tableau peuvent être initialisées par New. Cliquez ici pour en savoir plus. 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="370B1CA0-893A-48ED-89C1-AB167A812504"'
     Private WithEvents _Text1_2 As System.Windows.Forms.TextBox
     Public WithEvents Command4 As System.Windows.Forms.Button
     Public WithEvents Label4 As System.Windows.Forms.Label
@@ -146,7 +140,6 @@ TLC:
 
     Private Sub Text1_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles _Text1_1.KeyPress, _Text1_0.KeyPress, _Text1_8.KeyPress, _Text1_5.KeyPress, _Text1_4.KeyPress, _Text1_7.KeyPress, _Text1_6.KeyPress, _Text1_2.KeyPress, _Text1_3.KeyPress
         Dim KeyAscii As Integer = Asc(eventArgs.KeyChar)
-        Debug.WriteLine("")
         ' Only a null character is swallowed. Every other key passes through unchanged.
         If KeyAscii = 0 Then eventArgs.Handled = True
         eventArgs.KeyChar = Convert.ToChar(KeyAscii)
@@ -200,7 +193,7 @@ TLC:
 
         Return lat_chn
     End Function
-    Public Function Conv_Lng_chn(ByVal lng As String) As String
+    Public Function Conv_Lng_Chn(ByVal lng As String) As String
         Dim lng_chn As String
         Dim lng_r As Double
         Dim lng_deg As Double
@@ -389,15 +382,15 @@ TCarteOpenStreetmap:
         ligne = My.Computer.Clipboard.GetText()
         If Trim(ligne) = "" Then GoTo Tdexode
         tbl = ligne.Split(",")
-        [long] = Val(tbl(0))
+        lat = Val(tbl(0))
         ligne = tbl(1)
         tbl = ligne.Split(vbLf)
 
-        lat = Val(tbl(0))
-        Text1(0).Text = CvDecUS(lat)
+        [long] = Val(tbl(0))
+        Text1(0).Text = CvDecUS([long])
         ' The first comma field goes to the latitude box and the text up to the line feed goes to
-        ' the longitude box, despite the variable names.
-        Text1(1).Text = CvDecUS([long]) 'Prend en compte La valeur séparateur en geoportail lat ; long
+        ' the longitude box.
+        Text1(1).Text = CvDecUS(lat) 'Prend en compte La valeur séparateur en geoportail lat ; long
         ' Errors raised inside DecodeGeoInv, such as a failed download, come back to ERR_dex here
         ' and only beep. The boxes keep the coordinates already written.
         DecodeGeoInv("http://maps.googleapis.com/maps/api/geocode/xml?latlng=" + Text1(1).Text + "," + Text1(0).Text + "&sensor=false")
@@ -411,7 +404,6 @@ ERR_dex:
 
     Public Sub DecodeASC()
         Dim Coordonnees As String = ""
-        Dim t As String
         Dim iii As Integer
         Dim ligne() As String
 
@@ -421,8 +413,7 @@ ERR_dex:
         Next
 
         Coordonnees = My.Computer.Clipboard.GetText()
-        t = Coordonnees
-        ligne = t.Split(",")
+        ligne = Coordonnees.Split(",")
 
         For Each elem As String In ligne
             Console.WriteLine(elem)
@@ -454,7 +445,7 @@ TDexode:
         Dim i As Integer
         Dim ligne As String = ""
         Dim tbl() As String
-        Dim [long] As Double
+        Dim lat As Double
 
         On Error GoTo ERR_dex
         For i = 0 To 1
@@ -466,8 +457,8 @@ TDexode:
         tbl = ligne.Split("@")
         ligne = tbl(1)
         tbl = ligne.Split(",")
-        [long] = Val(tbl(0))
-        Text1(1).Text = CvDecUS([long]) 'recuperation de la lat : avant premire virgule
+        lat = Val(tbl(0))
+        Text1(1).Text = CvDecUS(lat) 'recuperation de la lat : avant premire virgule
         Text1(0).Text = CvDecUS(Val(tbl(1))) 'recuperation du long : apres premire virgule
         DecodeGeoInv("http://maps.googleapis.com/maps/api/geocode/xml?latlng=" + Text1(1).Text + "," + Text1(0).Text + "&sensor=false")
 
@@ -527,7 +518,7 @@ TDexode:
             .Columns.Add(Entetes(5), TW1 \ 6)
             .Columns.Add(Entetes(6), TW1 \ 15)
             .Columns.Add(Entetes(7), TW1 \ 15)
-            .Columns.Add(Entetes(8), CInt(40))
+            .Columns.Add(Entetes(8), 40)
         End With
         Label2(4).Text = Entetes(4)
         Label2(5).Text = Entetes(5)
@@ -635,7 +626,6 @@ Derr:
 
     Private Sub decode_OZI_WPT(ByRef ligne As String, ByRef tbl() As String, ByRef err As Integer)
         Dim s As String = ""
-        Dim s1 As String = ""
         Dim t_split() As String
         On Error GoTo Derr
         s = ","
@@ -650,7 +640,6 @@ Derr:
 
     Private Sub decode_OZI_PNT(ByRef ligne As String, ByRef tbl() As String, ByRef err As Integer)
         Dim s As String = ""
-        Dim s1 As String = ""
         Dim t_split() As String
         On Error GoTo Derr
         s = ","
@@ -715,22 +704,18 @@ Derr:
     Public Sub DecodeGeoInv(ByVal Cible As String)
         Const ADRESSE_DB As String = "<formatted_address>"
         Const ADRESSE_FIN As String = "</formatted_address>"
-        Dim url As String
         Dim positionDB As Integer
         Dim Data As String
-        Dim DataLocal As String = Nothing
         Dim Reader As System.IO.StreamReader
         Dim MyWebClientGET As System.Net.WebClient
         Dim Stream As System.IO.Stream
         Dim Balise As String
         Dim Adresse As String
 
-        url = Cible
         MyWebClientGET = New System.Net.WebClient
-        DataLocal = Cible
         ' The whole reply is read into memory. Network errors are not handled here and go to the
         ' caller's handler.
-        Stream = MyWebClientGET.OpenRead(url)
+        Stream = MyWebClientGET.OpenRead(Cible)
         Reader = New System.IO.StreamReader(Stream)
         Data = Reader.ReadToEnd
         Balise = ADRESSE_DB
