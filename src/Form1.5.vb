@@ -2,7 +2,7 @@ Imports System.Drawing
 Imports System.Globalization.CultureInfo
 Imports System.Text
 Imports Microsoft.VisualBasic.ControlChars
-Imports System.io
+Imports System.IO
 Imports Microsoft.VisualBasic.FileIO
 Partial Friend Class Form1
     Inherits System.Windows.Forms.Form
@@ -10,17 +10,10 @@ Partial Friend Class Form1
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Dim LAT1 As String
         Dim LONG1 As String
-        Dim tt1 As String
-        Dim ColTexto As Double
-        Dim Mess As String
-        Dim Dur As Double
-        Dim St_Inter As String()
+        Dim url As String
 
 
         If Text1(1).Text.Trim = "" Or Text1(0).Text.Trim = "" Then flash(ColorTranslator.ToOle(Color.Green), "Coordonnées non définies", 1.5) : Exit Sub
-        If Not IsNumeric(Text1(0).Text) Or Not IsNumeric(Text1(1).Text) Then
-
-        End If
         LAT1 = Text1(1).Text
         LAT1 = LAT1.Trim
         LONG1 = Text1(0).Text
@@ -29,8 +22,8 @@ Partial Friend Class Form1
         If WebOK Then
             ' The coordinates go into the URL exactly as typed (only trimmed) in
             ' latitude,longitude order; unlike the altitude path, no number conversion is applied.
-            tt1 = "http://maps.googleapis.com/maps/api/geocode/xml?latlng=" + LAT1 + "," + LONG1 + "&sensor=false"
-            DecodeGeoInv(tt1)
+            url = "http://maps.googleapis.com/maps/api/geocode/xml?latlng=" + LAT1 + "," + LONG1 + "&sensor=false"
+            DecodeGeoInv(url)
         Else
             ' With no connection flagged, this click only runs the connection test, so the lookup
             ' needs a second click.
@@ -64,15 +57,14 @@ Partial Friend Class Form1
 
 
         If Text4.Text.Trim = "" Then flash(ColorTranslator.ToOle(Color.Green), "Aucune chaine de recherche demandée'", 2) : Exit Sub
-        Dim Pasdeboucle As Integer = 1
         ' J is 1-based, so items are read at J - 1.
-        For J = Pasdeboucle To ListView2.Items.Count
+        For J = 1 To ListView2.Items.Count
             mot_Reel = New StringBuilder("")
             mot_recherche = Text4.Text
 
             ' The first eight columns are joined with leading spaces, so a search term containing
             ' a space can match across two adjacent columns.
-            For I = 1 To 8 Step 1
+            For I = 1 To 8
                 mot_Reel.Append(" " + ListView2.Items(J - 1).SubItems(I - 1).Text)
             Next I
             ' Both sides are upper-cased only when Check1 is ticked; otherwise the match is
@@ -91,7 +83,7 @@ Partial Friend Class Form1
                 ' Output records hold nine ';'-separated fields, columns 0 to 8, although the
                 ' match used only 0 to 7.
                 Chn_Extract = ListView2.Items(J - 1).SubItems(0).Text
-                If CoordEnGradesToolStripMenuItem.Checked Then Chn_Extract = Conv_Lng_chn(Chn_Extract)
+                If CoordEnGradesToolStripMenuItem.Checked Then Chn_Extract = Conv_Lng_Chn(Chn_Extract)
                 StRet += Chn_Extract
                 For I = 1 To 8
                     Chn_Extract = ListView2.Items(J - 1).SubItems(I).Text
@@ -123,11 +115,10 @@ Partial Friend Class Form1
     End Sub
 
     Sub itin()
-        Dim A As String = "http://maps.google.com/maps?output=kml&saddr=@28.635308,77.22496+&daddr=@29.152161,76.069336&key=XXX"
+        Dim A As String
 
         Dim Pt As New Pt_GEOGRAPHIQUE
         Dim GoalPt As New Pt_GEOGRAPHIQUE
-        GoalPt = Nothing : Pt = Nothing
         Pt.LatDegDD = RefLat
         Pt.LonDegDD = RefLon
         ' A zero latitude counts as an undefined origin, so an origin exactly on the equator is
@@ -161,13 +152,13 @@ Partial Friend Class Form1
     End Sub
 
     Private Sub AppelAlt()
-        Dim Cordon As String
+        Dim url As String
         Dim CoordG As String
         If WebOK Then
             CoordG = Coord_pour_Google()
             If CoordG <> "" Then
-                Cordon = "http://maps.googleapis.com/maps/api/elevation/json?locations=" + CoordG + "&sensor=false"
-                DecodeAltitude(Cordon)
+                url = "http://maps.googleapis.com/maps/api/elevation/json?locations=" + CoordG + "&sensor=false"
+                DecodeAltitude(url)
             Else : Exit Sub
             End If
         Else
@@ -177,13 +168,11 @@ Partial Friend Class Form1
     ''' <summary>
     ''' Returns "longitude,latitude", the reverse of Coord_pour_Google.
     ''' </summary>
-    Private Function LongLaT() As String
+    Private Function LongLat() As String
         Dim LAT1 As String
         Dim LONG1 As String
 
-        If Text1(1).Text.Trim = "" Or Text1(0).Text.Trim = "" Then flash(ColorTranslator.ToOle(Color.Green), "Coordonnées non définies", 1.5) : Return ("") : Exit Function
-        If Not IsNumeric(Text1(0).Text) Or Not IsNumeric(Text1(1).Text) Then
-        End If
+        If Text1(1).Text.Trim = "" Or Text1(0).Text.Trim = "" Then flash(ColorTranslator.ToOle(Color.Green), "Coordonnées non définies", 1.5) : Return ("")
         LAT1 = Text1(1).Text
         LAT1 = LAT1.Trim
         LONG1 = Text1(0).Text
@@ -191,7 +180,7 @@ Partial Friend Class Form1
 
         LAT1 = CvDecUS(LAT1)
         LONG1 = CvDecUS(LONG1)
-        If LAT1 = "" Or LONG1 = "" Then flash(ColorTranslator.ToOle(Color.Blue), "Coordonnées non définies", 1.5) : Return ("") : Exit Function
+        If LAT1 = "" Or LONG1 = "" Then flash(ColorTranslator.ToOle(Color.Blue), "Coordonnées non définies", 1.5) : Return ("")
         Return (LONG1 + "," + LAT1)
     End Function
 
@@ -206,10 +195,7 @@ Partial Friend Class Form1
         Dim posvirg As Integer
 
         Siteweb = Cible
-        wbclient1 = Nothing
-        rep = Nothing
         wbclient1 = New System.Net.WebClient()
-        Siteweb = Cible
 
         stream1 = wbclient1.OpenRead(Siteweb)
         Dim sr1 As New StreamReader(stream1)
@@ -238,13 +224,13 @@ Partial Friend Class Form1
         Dim LAT1 As String
         Dim LONG1 As String
 
-        If Text1(1).Text.Trim = "" Or Text1(0).Text.Trim = "" Then flash(ColorTranslator.ToOle(Color.Green), "Coordonnées non définies", 1.5) : Return ("") : Exit Function
+        If Text1(1).Text.Trim = "" Or Text1(0).Text.Trim = "" Then flash(ColorTranslator.ToOle(Color.Green), "Coordonnées non définies", 1.5) : Return ("")
         LAT1 = Text1(1).Text
         LAT1 = LAT1.Trim
         LONG1 = Text1(0).Text
         LONG1 = LONG1.Trim
 
-        If LAT1 = "" Or LONG1 = "" Then flash(ColorTranslator.ToOle(Color.Blue), "Coordonnées non définies", 1.5) : Return ("") : Exit Function
+        If LAT1 = "" Or LONG1 = "" Then flash(ColorTranslator.ToOle(Color.Blue), "Coordonnées non définies", 1.5) : Return ("")
 
         LONG1 = CdblStr(LONG1)
         LAT1 = CdblStr(LAT1)
@@ -260,8 +246,6 @@ Partial Friend Class Form1
         ' ChnCarte is filled only by a search with at least one match, so nothing happens before
         ' one.
         If ChnCarte <> "" Then
-            chn1 = ""
-            chn2 = ""
             chn2 = Jscript.Liste_Poi(ChnCarte)
             If Delta_Pos > 0.000001 Then
                 ' Natural log: Delta_Pos 0.01 gives Int(ln 500000) = 13, and 50 gives Int(ln 100)
