@@ -1,5 +1,4 @@
 Imports System
-Imports VB = Microsoft.VisualBasic
 
 Partial Friend Class Form1
 	Inherits System.Windows.Forms.Form

@@ -153,7 +153,7 @@ Partial Class Form1
         IniCharge()
         ' The split runs after IniCharge so the column headers come from the ini file when it
         ' supplies them.
-        ChEnt = ChnEnteteMyco.Split(CType(";", Char))
+        ChEnt = ChnEnteteMyco.Split(";"c)
 
         ' The date field is filled after the clear above, so it is not wiped.
         Text1(3).Text = Date.Today
@@ -161,13 +161,13 @@ Partial Class Form1
         MonthCalendar1.Top = 30
 
 
-        Dim toto As String
+        Dim PageTemp As String
         Dim PathFic As String
         PathFic = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().Location)
-        toto = PathFic & "\" & "$$#tmp.html"
+        PageTemp = PathFic & "\" & "$$#tmp.html"
 
         ' A temporary page left over from an earlier run is deleted at start-up.
-        If ExisteFile(toto) Then Kill(toto)
+        If ExisteFile(PageTemp) Then Kill(PageTemp)
     End Sub
 
     Sub Init_2()
@@ -175,7 +175,7 @@ Partial Class Form1
             ListeCharge(FicDefaut)
         Else
 
-            Dim lsv As ListViewItem = ListView2.Items.Add("") : lsv = Nothing
+            ListView2.Items.Add("")
 
         End If
         listview2_Click(ListView2, New System.EventArgs())
